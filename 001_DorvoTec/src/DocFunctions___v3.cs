@@ -1,0 +1,105 @@
+using System;
+using System.Runtime.CompilerServices;
+using System.Runtime.InteropServices;
+
+namespace DorvoTec
+{
+	/// <summary>
+	/// Same member set and DispIds as v1 and v2 under a separate GUID. Keep the GUID and the member
+	/// order unchanged, because the vtable slots follow declaration order.
+	/// </summary>
+	[ComImport]
+	[Guid("0C172DA8-76CA-4958-85C1-7C7F51B5E228")]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
+	public interface DocFunctions___v3
+	{
+		[DispId(1610809347)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		short DocumentRecalculate();
+
+		[DispId(1610809348)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		short DocumentClose();
+
+		[DispId(1610809349)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		short DocumentNew([In][MarshalAs(UnmanagedType.BStr)] string sDocType);
+
+		[DispId(1610809350)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		short DocumentNewFromTemplate([In][MarshalAs(UnmanagedType.BStr)] string sTemplateDocumentName);
+
+		[DispId(1610809351)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		short ExportToDTFFile([In][MarshalAs(UnmanagedType.BStr)] string sDocNo);
+
+		[DispId(1610809352)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		short SetActiveTab([In] short iTab);
+
+		[DispId(1610809353)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		short SetActiveDocumentIndex([In] short iDocumentIndex);
+
+		[DispId(1610809354)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		short RefreshDisplay();
+
+		[DispId(1610809355)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		short SetDocumentHeaderValue([In][MarshalAs(UnmanagedType.BStr)] string sValueName, [In][MarshalAs(UnmanagedType.Struct)] object vValue, [In] bool bRefreshDisplay);
+
+		[DispId(1745027074)]
+		short DocumentChanged
+		{
+			[DispId(1745027074)]
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			get;
+		}
+
+		[DispId(1745027073)]
+		short DocumentOpenCount
+		{
+			[DispId(1745027073)]
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			get;
+		}
+
+		[DispId(1610809356)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		short DocumentOpen([In][MarshalAs(UnmanagedType.BStr)] string sSearchField, [In][MarshalAs(UnmanagedType.Struct)] object SearchValue);
+
+		/// <summary>
+		/// The caller must cast the returned VARIANT to the header field's type.
+		/// </summary>
+		[DispId(1610809357)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		[return: MarshalAs(UnmanagedType.Struct)]
+		object GetDocumentHeaderValue([In][MarshalAs(UnmanagedType.BStr)] string sValueName);
+
+		[DispId(1745027072)]
+		short GetActiveDocumentIndex
+		{
+			[DispId(1745027072)]
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			get;
+		}
+
+		[DispId(1610809358)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		short DocumentPrint([In][MarshalAs(UnmanagedType.BStr)] string sLayoutFileName, [In][MarshalAs(UnmanagedType.BStr)] string sCoverPageFileName, [In][MarshalAs(UnmanagedType.BStr)] string sCoverPageMessageText, [In] short iPrintMethod, [In][MarshalAs(UnmanagedType.BStr)] string sSpecSheetList, [In][MarshalAs(UnmanagedType.BStr)] string sLiteratureList, [In] bool bPromptBeforePrintingPDFFiles, [Optional][In][MarshalAs(UnmanagedType.BStr)] string sPrinterName);
+
+		[DispId(1610809361)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		[return: MarshalAs(UnmanagedType.BStr)]
+		string DocumentInUseBy([In][MarshalAs(UnmanagedType.BStr)] string sDocNo);
+
+		[DispId(1610809362)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		short DocumentSave();
+
+		[DispId(1610809364)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		short DocumentSaveAsNextRevision([In] bool bDeletePreviousRevision);
+	}
+}
