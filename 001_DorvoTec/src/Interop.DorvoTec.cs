@@ -446,6 +446,89 @@ namespace DorvoTec
         [sys.Runtime.CompilerServices.MethodImplAttribute(sys.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [sys.Runtime.InteropServices.DispIdAttribute(1610809489)]
         public virtual extern bool RestoreIfMinimized();
+
+        [sys.Runtime.InteropServices.DispIdAttribute(1745027144)]
+        public virtual extern DorvoTec.ProductDatabases ProductDatabases
+        {
+            [sys.Runtime.CompilerServices.MethodImplAttribute(sys.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [sys.Runtime.InteropServices.DispIdAttribute(1745027144)]
+            [return: sys.Runtime.InteropServices.MarshalAs(sys.Runtime.InteropServices.UnmanagedType.Interface)]
+            get;
+        }
+
+        [sys.Runtime.InteropServices.DispIdAttribute(1745027143)]
+        public virtual extern DorvoTec.DocFunctions DocFunctions
+        {
+            [sys.Runtime.CompilerServices.MethodImplAttribute(sys.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [sys.Runtime.InteropServices.DispIdAttribute(1745027143)]
+            [return: sys.Runtime.InteropServices.MarshalAs(sys.Runtime.InteropServices.UnmanagedType.Interface)]
+            get;
+        }
+
+        [sys.Runtime.InteropServices.DispIdAttribute(1745027142)]
+        public virtual extern DorvoTec.ItemFunctions ItemFunctions
+        {
+            [sys.Runtime.CompilerServices.MethodImplAttribute(sys.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [sys.Runtime.InteropServices.DispIdAttribute(1745027142)]
+            [return: sys.Runtime.InteropServices.MarshalAs(sys.Runtime.InteropServices.UnmanagedType.Interface)]
+            get;
+        }
+
+        [sys.Runtime.InteropServices.DispIdAttribute(1745027141)]
+        public virtual extern string InstallationPath
+        {
+            [sys.Runtime.CompilerServices.MethodImplAttribute(sys.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [sys.Runtime.InteropServices.DispIdAttribute(1745027141)]
+            [return: sys.Runtime.InteropServices.MarshalAs(sys.Runtime.InteropServices.UnmanagedType.BStr)]
+            get;
+        }
+
+        [sys.Runtime.InteropServices.DispIdAttribute(1745027140)]
+        public virtual extern DorvoTec.Users Users
+        {
+            [sys.Runtime.CompilerServices.MethodImplAttribute(sys.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [sys.Runtime.InteropServices.DispIdAttribute(1745027140)]
+            [return: sys.Runtime.InteropServices.MarshalAs(sys.Runtime.InteropServices.UnmanagedType.Interface)]
+            get;
+        }
+
+        [sys.Runtime.InteropServices.DispIdAttribute(1745027139)]
+        public virtual extern string VersionMajor
+        {
+            [sys.Runtime.CompilerServices.MethodImplAttribute(sys.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [sys.Runtime.InteropServices.DispIdAttribute(1745027139)]
+            [return: sys.Runtime.InteropServices.MarshalAs(sys.Runtime.InteropServices.UnmanagedType.BStr)]
+            get;
+        }
+
+        [sys.Runtime.InteropServices.DispIdAttribute(1745027138)]
+        public virtual extern string VersionMinor
+        {
+            [sys.Runtime.CompilerServices.MethodImplAttribute(sys.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [sys.Runtime.InteropServices.DispIdAttribute(1745027138)]
+            [return: sys.Runtime.InteropServices.MarshalAs(sys.Runtime.InteropServices.UnmanagedType.BStr)]
+            get;
+        }
+
+        public virtual extern event DorvoTec.__Application_BeforeSaveDocumentEventHandler BeforeSaveDocument;
+        public virtual extern event DorvoTec.__Application_AfterSaveDocumentEventHandler AfterSaveDocument;
+        public virtual extern event DorvoTec.__Application_BeforePrintEventHandler BeforePrint;
+        public virtual extern event DorvoTec.__Application_BeforePrintDocumentEventHandler BeforePrintDocument;
+        public virtual extern event DorvoTec.__Application_BeforePreviewActionEventHandler BeforePreviewAction;
+        public virtual extern event DorvoTec.__Application_AfterOpenDocumentEventHandler AfterOpenDocument;
+        public virtual extern event DorvoTec.__Application_BeforeConvertDocumentEventHandler BeforeConvertDocument;
+        public virtual extern event DorvoTec.__Application_AfterConvertDocumentEventHandler AfterConvertDocument;
+        public virtual extern event DorvoTec.__Application_AfterNewDocumentEventHandler AfterNewDocument;
+        public virtual extern event DorvoTec.__Application_BeforeRenameDocumentEventHandler BeforeRenameDocument;
+        public virtual extern event DorvoTec.__Application_AfterRenameDocumentEventHandler AfterRenameDocument;
+        public virtual extern event DorvoTec.__Application_BeforeDeleteDocumentEventHandler BeforeDeleteDocument;
+        public virtual extern event DorvoTec.__Application_AfterDeleteDocumentEventHandler AfterDeleteDocument;
+        public virtual extern event DorvoTec.__Application_AfterAppExitEventHandler AfterAppExit;
+        public virtual extern event DorvoTec.__Application_BeforeContactSelectionEventHandler BeforeContactSelection;
+        public virtual extern event DorvoTec.__Application_AfterContactSelectionEventHandler AfterContactSelection;
+        public virtual extern event DorvoTec.__Application_BeforeShippingSelectionEventHandler BeforeShippingSelection;
+        public virtual extern event DorvoTec.__Application_AfterShippingSelectionEventHandler AfterShippingSelection;
+        public virtual extern event DorvoTec.__Application_BeforeEmailRecipientSelectionEventHandler BeforeEmailRecipientSelection;
     }
 }
 
