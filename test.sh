@@ -3,7 +3,11 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 if [ -z "${DISPLAY:-}" ]; then
-  exec xvfb-run -a -s "-screen 0 1280x1024x24" bash "$0" "$@"
+  exec xvfb-run -a -s "-screen 0 1280x1024x24" env START_WINDOW_MANAGER=1 bash "$0" "$@"
+fi
+if [ -n "${START_WINDOW_MANAGER:-}" ]; then
+  openbox >/dev/null 2>&1 &  # minimising a window needs a window manager
 fi
 export MONO_IOMAP=all
 dotnet test 001_DorvoTec/tests
+dotnet test 002_LansaTro/tests --blame-hang-timeout 5m
