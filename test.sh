@@ -8,6 +8,11 @@ fi
 if [ -n "${START_WINDOW_MANAGER:-}" ]; then
   openbox >/dev/null 2>&1 &  # minimising a window needs a window manager
 fi
-export MONO_IOMAP=all
+export MONO_IOMAP=all FONTCONFIG_FILE="$PWD/fonts.conf"
+exec 3< <(exec python3 stubs/lansatro/server.py 0)  # the LansaTro stand-in, on a free port
+server=$!
+trap 'kill $server 2>/dev/null' EXIT
+read -r LANSATRO_URL <&3
+export LANSATRO_URL
 dotnet test 001_DorvoTec/tests
 dotnet test 002_LansaTro/tests --blame-hang-timeout 5m

@@ -53,6 +53,9 @@ Public Module Running
                    End Sub)
     End Sub
 
+    ''' <summary>The LansaTro stand-in that the test command started.</summary>
+    Public ReadOnly LansaTroUrl As String = Environment.GetEnvironmentVariable("LANSATRO_URL")
+
     Public Sub StoreLogin(ByVal user As String, ByVal password As String, ByVal url As String, ByVal owner As String)
         Using key = Registry.CurrentUser.CreateSubKey("Software\QWLansaTro")
             key.SetValue("UserName", user)

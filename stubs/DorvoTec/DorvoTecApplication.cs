@@ -14,7 +14,7 @@ namespace DorvoTecStandIn
     public class DorvoTecApplication : DorvoTec.Application
     {
         private readonly Quote quote = new Quote();
-        private readonly DorvoTecWindow window;
+        public readonly DorvoTecWindow Window;
 
         public DorvoTecApplication()
         {
@@ -24,15 +24,15 @@ namespace DorvoTecStandIn
                 var at = line.IndexOf('=');
                 if (at > 0) quote.Header[line.Substring(0, at)] = line.Substring(at + 1);
             }
-            window = new DorvoTecWindow(this, quote);
-            window.Show();
+            Window = new DorvoTecWindow(this, quote);
+            Window.Show();
         }
 
         public DorvoTec.DocFunctions DocFunctions => quote;
 
         public void SetStatusBarMessage(string sMessage, bool bBeep = false, bool bLogInHistory = false)
         {
-            window.StatusBar.Text = sMessage;
+            Window.StatusBar.Text = sMessage;
         }
 
 #pragma warning disable CS0067 // DorvoTec's other events: the stand-in never raises them.

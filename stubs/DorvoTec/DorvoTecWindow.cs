@@ -18,8 +18,8 @@ namespace DorvoTecStandIn
             this.quote = quote;
             Text = "DorvoTec (stand-in)";
             StartPosition = FormStartPosition.Manual;
-            Location = new Point(40, 580);
-            Size = new Size(560, 460);
+            Location = new Point(40, 610);
+            Size = new Size(560, 400);
             values.Columns.Add("Header value", 180);
             values.Columns.Add("Quote", 170);
             values.Columns.Add("Saved", 170);
