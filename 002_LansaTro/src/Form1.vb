@@ -47,12 +47,12 @@ Public Class Form1
             postData = postData & "<root>"
             postData = postData & "<action>" & MonkeyAction & "</action>"
             postData = postData & "<data>"
-            postData = postData & "<auth_username>" & UserName & "</auth_username>"
+            postData = postData & "<auth_username>" & System.Security.SecurityElement.Escape(UserName) & "</auth_username>"
             postData = postData & "<auth_password>" & EncryptedPassword & "</auth_password>"
             postData = postData & "</data>"
             postData = postData & "</root>"
-            ' The body is encoded as ASCII, so any character outside ASCII is sent as '?'.
-            Dim byteArray() As Byte = System.Text.Encoding.ASCII.GetBytes(postData)
+            ' The body is encoded as UTF-8, the encoding of an XML document without a declaration.
+            Dim byteArray() As Byte = System.Text.Encoding.UTF8.GetBytes(postData)
             request.ContentType = "text/xml"
             ' ContentLength must equal the encoded byte count and must be set before
             ' GetRequestStream is called.
@@ -104,19 +104,19 @@ Public Class Form1
             postData = postData & "<root>"
             postData = postData & "<action>modify-opportunity</action>"
             postData = postData & "<data>"
-            postData = postData & "<auth_username>" & UserName & "</auth_username>"
+            postData = postData & "<auth_username>" & System.Security.SecurityElement.Escape(UserName) & "</auth_username>"
             postData = postData & "<auth_password>" & EncryptedPassword & "</auth_password>"
             postData = postData & "<id>" & txtOppID.Text & "</id>"
             postData = postData & "<active>true</active>"
-            postData = postData & "<title>" & txtOppTitle.Text & "</title>"
-            postData = postData & "<company>" & txtOppCompany.Text & "</company>"
-            postData = postData & "<contact>" & txtOppContact.Text & "</contact>"
-            postData = postData & "<phone>" & txtOppPhone.Text & "</phone>"
-            postData = postData & "<email>" & txtOppEmail.Text & "</email>"
+            postData = postData & "<title>" & System.Security.SecurityElement.Escape(txtOppTitle.Text) & "</title>"
+            postData = postData & "<company>" & System.Security.SecurityElement.Escape(txtOppCompany.Text) & "</company>"
+            postData = postData & "<contact>" & System.Security.SecurityElement.Escape(txtOppContact.Text) & "</contact>"
+            postData = postData & "<phone>" & System.Security.SecurityElement.Escape(txtOppPhone.Text) & "</phone>"
+            postData = postData & "<email>" & System.Security.SecurityElement.Escape(txtOppEmail.Text) & "</email>"
             ' Names are mapped back to IDs through the cached Contacts and Statuses arrays. An
             ' unmatched name sends an empty element.
             postData = postData & "<owner>" & ReturnContactID(cboOwner.Text) & "</owner>"
-            postData = postData & "<source>" & txtOppSource.Text & "</source>"
+            postData = postData & "<source>" & System.Security.SecurityElement.Escape(txtOppSource.Text) & "</source>"
             postData = postData & "<status>" & ReturnStatusID(cboStatus.Text) & "</status>"
             postData = postData & "<probability>" & txtOppProbability.Text & "</probability>"
             ' This strips the group separators added by FormatNumber, so "1,234.50" becomes
@@ -125,10 +125,10 @@ Public Class Form1
             ' Dates are sent as eight digits: year, month, day.
             postData = postData & "<closedate>" & dtCloseDate.Value.ToString("yyyyMMdd") & "</closedate>"
             postData = postData & "<followup>" & dtOppFollowup.Value.ToString("yyyyMMdd") & "</followup>"
-            postData = postData & "<notes>" & txtOppNotes.Text & "</notes>"
+            postData = postData & "<notes>" & System.Security.SecurityElement.Escape(txtOppNotes.Text) & "</notes>"
             postData = postData & "</data>"
             postData = postData & "</root>"
-            Dim byteArray() As Byte = System.Text.Encoding.ASCII.GetBytes(postData)
+            Dim byteArray() As Byte = System.Text.Encoding.UTF8.GetBytes(postData)
             request.ContentType = "text/xml"
             request.ContentLength = byteArray.Length
             Dim dataStream As Stream = request.GetRequestStream()
@@ -238,8 +238,11 @@ Public Class Form1
         Try
             Opportunities = LoadOpportunityEntity(returnXMLData)
         Catch ex As Exception
-
+            Opportunities = Nothing
+            MessageBox.Show("Loading the LansaTro Opportunities Failed: " & vbCrLf & If(ErrorResponse <> "", ErrorResponse, ex.Message))
         End Try
+        ' A failed or unreadable list leaves no opportunity to match, rather than Nothing or the last list.
+        If Opportunities Is Nothing Then Opportunities = {}
     End Sub
     ''' <summary>
     ''' LoadXml sits outside the Try, so empty or malformed XML throws to the caller. A row missing
@@ -347,6 +350,7 @@ Public Class Form1
                 GlobalActionInProgress = False
             Catch ex As Exception
                 GlobalActionInProgress = False
+                MessageBox.Show("Contact Search Failed: " & vbCrLf & If(ErrorResponse <> "", ErrorResponse, ex.Message))
             End Try
         End If
     End Sub
@@ -695,7 +699,8 @@ Public Class Form1
             Dim regKey As Microsoft.Win32.RegistryKey
 
             regKey = Registry.CurrentUser.OpenSubKey("Software", True)
-            regKey.CreateSubKey("QWLansaTro")
+            regKey.CreateSubKey("QWLansaTro").Close()
+            regKey.Close()
             regKey = Registry.CurrentUser.OpenSubKey("Software\QWLansaTro", True)
 
             UserName = regKey.GetValue("UserName", "")
@@ -722,7 +727,8 @@ Public Class Form1
             Dim regKey As Microsoft.Win32.RegistryKey
 
             regKey = Registry.CurrentUser.OpenSubKey("Software", True)
-            regKey.CreateSubKey("QWLansaTro")
+            regKey.CreateSubKey("QWLansaTro").Close()
+            regKey.Close()
             regKey = Registry.CurrentUser.OpenSubKey("Software\QWLansaTro", True)
 
             regKey.SetValue("UserName", UserName)
@@ -941,7 +947,7 @@ Public Class Form1
 
                     Me.WindowState = FormWindowState.Minimized
                 Else
-                    MessageBox.Show("Opportunity Creation Failed: " & vbCrLf & sResponse)
+                    MessageBox.Show("Opportunity Creation Failed: " & vbCrLf & sResponse & sError)
                 End If
             Else
                 MsgBox("There are no documents currently open in DorvoTec.", MsgBoxStyle.Critical)

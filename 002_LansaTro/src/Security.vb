@@ -24,7 +24,7 @@ Public Class Security
             Next
             Return sb.ToString()
         Catch
-            Return pass
+            Return ""
         End Try
     End Function
     Private Function Encrypt(ByVal strText As String, ByVal strEncrKey As String) As String
@@ -69,7 +69,7 @@ Public Class Security
             Return encoding.GetString(ms.ToArray())
 
         Catch e As Exception
-            Return e.Message
+            Throw
         End Try
 
     End Function

@@ -46,6 +46,8 @@ Public Class Form1Tests
                       Assert.Equal("pa55word", form.txtPassword.Text)
                       Assert.Equal("Lee Park", form.cboDefaultOppOwner.Text)
                   End Sub)
+        Registry.CurrentUser.OpenSubKey("Software\QWLansaTro", True).SetValue("Password", "not encrypted")
+        WithForm1(Sub(form) Assert.Equal("", form.txtPassword.Text))
     End Sub
 
     <Fact>
@@ -84,7 +86,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub SavingTheQuoteOpensTheOpportunityFilledFromTheQuote()
-        StoreLogin("dana", "s3cret", "http://127.0.0.1:9", "")
+        StoreLogin("lee@lansatro.example", "demo", LansaTroUrl, "")
         WithForm1(Sub(form)
                       Dim quote = form.QWAppEvents.DocFunctions
                       quote.SetDocumentHeaderValue("SoldToCMOppRecID", "", False)

@@ -80,6 +80,11 @@ Public Class LansaTroTests
                       Assert.Equal(New Date(2027, 3, 31), form.dtCloseDate.Value.Date)
                       Assert.Equal(New Date(2027, 1, 15), form.dtOppFollowup.Value.Date)
                       Assert.Equal("Trade show", form.txtOppSource.Text)
+
+                      form.txtURL.Text = "http://127.0.0.1:9"
+                      Assert.Equal(1, AnswerMessageBoxes(Sub() DirectCast(form.QWAppEvents, DorvoTecApplication).SaveQuote()))
+                      Assert.Equal("501", form.txtOppID.Text)
+                      Assert.Equal(QuoteValue(form, "DocName"), form.txtOppTitle.Text)
                   End Sub)
     End Sub
 
@@ -90,10 +95,10 @@ Public Class LansaTroTests
                       Dim dorvoTec = DirectCast(form.QWAppEvents, DorvoTecApplication)
                       Dim quote = DirectCast(form.QWAppEvents.DocFunctions, Quote)
                       quote.SetDocumentHeaderValue("SoldToCMOppRecID", "", False)
-                      quote.SetDocumentHeaderValue("DocName", "Q-7001 Firewall", False)
+                      quote.SetDocumentHeaderValue("DocName", "Q-7001 Firewall & Café rack", False)
                       dorvoTec.SaveQuote()
                       form.cboStatus.Text = "Won"
-                      form.cmdSaveOpp.PerformClick()
+                      Assert.Equal(0, AnswerMessageBoxes(Sub() form.cmdSaveOpp.PerformClick()))
 
                       Dim newId = QuoteValue(form, "SoldToCMOppRecID")
                       Assert.Matches("^[0-9]+$", newId)
@@ -107,11 +112,11 @@ Public Class LansaTroTests
                       Assert.Equal(newId, form.txtOppID.Text)
                       Assert.Equal("Won", form.cboStatus.Text)
                       Assert.Equal("Lee Park", form.cboOwner.Text)
-                      form.txtOppTitle.Text = "Q-7001 Firewall, revised"
+                      form.txtOppTitle.Text = "Q-7001 Firewall & Café rack, revised"
                       form.cmdSaveOpp.PerformClick()
                       Assert.Equal(newId, QuoteValue(form, "SoldToCMOppRecID"))
                       dorvoTec.SaveQuote()
-                      Assert.Equal("Q-7001 Firewall, revised", form.txtOppTitle.Text)
+                      Assert.Equal("Q-7001 Firewall & Café rack, revised", form.txtOppTitle.Text)
                   End Sub)
     End Sub
 End Class

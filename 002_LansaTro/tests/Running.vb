@@ -74,6 +74,21 @@ Public Module Running
         Loop
     End Sub
 
+    ''' <summary>Runs the steps, closing each message box that they show, and returns how many there were.</summary>
+    Public Function AnswerMessageBoxes(ByVal steps As Action) As Integer
+        Dim answered As New HashSet(Of Form)
+        Using timer As New System.Windows.Forms.Timer() With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
+                                           If answered.Add(box) Then box.Close()
+                                       Next
+                                   End Sub
+            timer.Start()
+            steps()
+        End Using
+        Return answered.Count
+    End Function
+
     Public Sub ClearLogin()
         Registry.CurrentUser.DeleteSubKeyTree("Software\QWLansaTro", False)
     End Sub
