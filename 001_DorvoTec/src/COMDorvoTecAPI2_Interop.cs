@@ -7,10 +7,10 @@ namespace DorvoTec
     using VBA;
 
     /// <summary>
-    /// TypeLibType 0x0010 marks the interface as dual and every member is bound by DispId, so the
+    /// TypeLibType FHidden hides this version interface and every member is bound by DispId, so the
     /// DispId values, not the C# member order or names, must match the server's type library.
     /// </summary>
-    [ComImport, Guid("275257A2-7C43-11D9-862D-0002B387F5BC"), TypeLibType((short) 0x0010)]
+    [ComImport, Guid("275257A2-7C43-11D9-862D-0002B387F5BC"), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface DocFunctions___v0
     {
         /// <summary>
@@ -61,7 +61,7 @@ namespace DorvoTec
         short DocumentSaveAsNextRevision([In] bool bDeletePreviousRevision);
     }
 
-    [ComImport, TypeLibType((short) 0x0010), Guid("53E8EBFE-45C0-424C-8B95-D0DE3CF485F9")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden), Guid("53E8EBFE-45C0-424C-8B95-D0DE3CF485F9")]
     public interface CRMOppLineItems___v0
     {
         /// <summary>
@@ -143,7 +143,7 @@ namespace DorvoTec
         /// for an IEnumVARIANT, and the custom marshaler wraps that as a .NET IEnumerator; removing
         /// either attribute breaks enumeration.
         /// </summary>
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-4), TypeLibFunc((short) 0x40)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-4), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         public virtual extern IEnumerator GetEnumerator();
     }

@@ -10,7 +10,7 @@ namespace DorvoTec
     /// but changing any Guid or DispId value breaks the binding. DefaultMember points at Name,
     /// which carries DispId 0, the COM default value.
     /// </summary>
-    [DefaultMember("Name"), Guid("2065B034-3D73-4707-A982-029AF8019BB8"), ComImport, TypeLibType((short) 0x10)]
+    [DefaultMember("Name"), Guid("2065B034-3D73-4707-A982-029AF8019BB8"), ComImport, TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface ProductDatabase___v1
     {
         /// <summary>

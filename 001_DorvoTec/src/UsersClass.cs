@@ -5,7 +5,7 @@ namespace DorvoTec
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
 
-    [ClassInterface((short) 0), ComImport, Guid("275257A9-7C43-11D9-862D-0002B387F5BC")]
+    [ClassInterface(ClassInterfaceType.None), ComImport, Guid("275257A9-7C43-11D9-862D-0002B387F5BC")]
     public class UsersClass : _Users, Users, IEnumerable
     {
         /// <summary>
@@ -18,7 +18,7 @@ namespace DorvoTec
         /// DispId -4 exposes the COM enumerator. The marshaler adapts it to IEnumerator for
         /// foreach.
         /// </summary>
-        [MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc((short) 0x40), DispId(-4)]
+        [MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc(TypeLibFuncFlags.FHidden), DispId(-4)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         public virtual extern IEnumerator GetEnumerator();
     }

@@ -4,7 +4,7 @@ namespace DorvoTec
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
 
-    [ComImport, Guid("3BED0278-9E5C-4047-BD37-0B9F568E4558"), TypeLibType((short) 0x10d0)]
+    [ComImport, Guid("3BED0278-9E5C-4047-BD37-0B9F568E4558"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Application
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6003005B)]

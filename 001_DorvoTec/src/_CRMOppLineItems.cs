@@ -4,7 +4,7 @@ namespace DorvoTec
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
 
-    [Guid("24BA063E-C8EC-4336-9C1E-512BBA0A778E"), ComImport, TypeLibType((short) 0x10d0)]
+    [Guid("24BA063E-C8EC-4336-9C1E-512BBA0A778E"), ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _CRMOppLineItems
     {
         /// <summary>

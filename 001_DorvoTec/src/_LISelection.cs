@@ -11,7 +11,7 @@ namespace DorvoTec
     /// Declares the default member as Row, so late-bound callers indexing the selection reach Row
     /// through DispId 0.
     /// </summary>
-    [TypeLibType(4304), DefaultMember("Row"), Guid("0AC1E278-8AE8-4318-8BA2-6773A82141D4")]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), DefaultMember("Row"), Guid("0AC1E278-8AE8-4318-8BA2-6773A82141D4")]
     [ComImport]
     public interface _LISelection
     {

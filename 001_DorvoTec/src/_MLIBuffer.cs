@@ -6,7 +6,7 @@ namespace DorvoTec
     using System.Runtime.InteropServices;
     using System.Runtime.InteropServices.ComTypes;
 
-    [TypeLibType(4304), Guid("F8402807-95C3-4867-9E92-55599E22A373")]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), Guid("F8402807-95C3-4867-9E92-55599E22A373")]
     [ComImport]
     public interface _MLIBuffer
     {

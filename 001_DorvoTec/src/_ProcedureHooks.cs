@@ -6,7 +6,7 @@ namespace DorvoTec
     using System.Runtime.InteropServices;
     using System.Runtime.InteropServices.ComTypes;
 
-    [TypeLibType(4304), Guid("57624B5A-261A-47E6-9281-DEE76D6F9191")]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), Guid("57624B5A-261A-47E6-9281-DEE76D6F9191")]
     [ComImport]
     public interface _ProcedureHooks
     {

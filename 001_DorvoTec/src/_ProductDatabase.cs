@@ -10,7 +10,7 @@ namespace DorvoTec
     /// <summary>
     /// Name is declared as the default member, but this interface does not declare Name itself.
     /// </summary>
-    [TypeLibType(4304), DefaultMember("Name"), Guid("FD569D6A-8645-4B05-92FD-A5C79F80E57C")]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), DefaultMember("Name"), Guid("FD569D6A-8645-4B05-92FD-A5C79F80E57C")]
     [ComImport]
     public interface _ProductDatabase
     {

@@ -10,7 +10,7 @@ namespace DorvoTec
     /// <summary>
     /// IEnumerable is implemented through DISPID_NEWENUM (-4), so foreach works on this collection.
     /// </summary>
-    [Guid("275257A0-7C43-11D9-862D-0002B387F5BC"), TypeLibType(4304)]
+    [Guid("275257A0-7C43-11D9-862D-0002B387F5BC"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     [ComImport]
     public interface _ProductDatabases : IEnumerable
     {
@@ -24,7 +24,7 @@ namespace DorvoTec
         /// reference must match the 2.0 runtime.
         /// </summary>
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [DispId(-4), MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc(0x40)]
+        [DispId(-4), MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         new IEnumerator GetEnumerator();
     }
 }

@@ -6,10 +6,10 @@ namespace DorvoTec
     using System.Runtime.InteropServices;
 
     /// <summary>
-    /// Dispatch-only (InterfaceType 2) source interface for application events; the event handlers
+    /// Dispatch-only (InterfaceIsIDispatch) source interface for application events; the event handlers
     /// bind by DispId, so the numbers must not change.
     /// </summary>
-    [InterfaceType(2), TypeLibType(0x1090), Guid("5F87FD1D-6A5B-4D6E-BFF3-A8C5DD72690B")]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), Guid("5F87FD1D-6A5B-4D6E-BFF3-A8C5DD72690B")]
     [ComImport]
     public interface __Application
     {

@@ -60,7 +60,7 @@ namespace DorvoTec
     /// The .NET side of the __Application source interface: the runtime hands a COM object's
     /// subscriptions to __Application_EventProvider, which advises one sink helper per handler.
     /// </summary>
-    [ComEventInterface(typeof(__Application), typeof(__Application_EventProvider)), ComVisible(false), TypeLibType((short) 16)]
+    [ComEventInterface(typeof(__Application), typeof(__Application_EventProvider)), ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface __Application_Event
     {
         event __Application_BeforeSaveDocumentEventHandler BeforeSaveDocument;
