@@ -47,7 +47,7 @@ namespace DorvoTec
             // exception. In that case m_ConnectionPoint stays null, the list is untouched, and the
             // add_ call that triggered Init fails without listing anything.
             this.m_ConnectionPointContainer.FindConnectionPoint(ref tmpIID, out tmpConnectionPoint);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(tmpConnectionPoint));
+            this.m_ConnectionPoint = tmpConnectionPoint;
             // The list is created only after the lookup succeeds, so a failed lookup leaves it as
             // it was, which is null on first use.
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
@@ -79,7 +79,7 @@ namespace DorvoTec
                 int tmpCookie = 0;
                 // Advise runs before the helper is listed. If it throws, nothing is added to the
                 // list, and the finally block still releases the lock.
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 // The cookie is the only key Unadvise accepts, so it has to be on the helper
                 // before remove_ can find that helper.
                 tmpSinkHelper.m_dwCookie = tmpCookie;
@@ -87,7 +87,7 @@ namespace DorvoTec
                 // Nothing checks for an existing equal subscription. Adding the same handler twice
                 // produces two helpers with two cookies, and each remove_BeforeSaveDocument call
                 // takes away only one of them.
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -127,8 +127,7 @@ namespace DorvoTec
                             // one passed to add_. A helper whose delegate here is null, including
                             // one added with a null handler, is never selected.
                             if (((tmpSinkHelper.m_BeforeSaveDocumentDelegate != null)
-                                        && ((tmpSinkHelper.m_BeforeSaveDocumentDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_BeforeSaveDocumentDelegate.Equals(handler)))
                             {
                                 // The helper is removed from the list before Unadvise runs. If
                                 // Unadvise throws, the helper is already unlisted, and the
@@ -146,7 +145,7 @@ namespace DorvoTec
                                 // that is, tmpCount was 1. Releasing the wrapper and nulling the
                                 // field makes the next add_ call run Init and look the connection
                                 // point up again from the container.
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 // Nulling the list together with the connection point keeps the
                                 // two fields in step, which both the Init guard in add_ and the
@@ -184,10 +183,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_AfterSaveDocumentDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -214,8 +213,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_AfterSaveDocumentDelegate != null)
-                                        && ((tmpSinkHelper.m_AfterSaveDocumentDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_AfterSaveDocumentDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -223,7 +221,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -254,10 +252,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_BeforePrintDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -284,8 +282,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_BeforePrintDelegate != null)
-                                        && ((tmpSinkHelper.m_BeforePrintDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_BeforePrintDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -293,7 +290,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -323,10 +320,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_BeforePrintDocumentDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -353,8 +350,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_BeforePrintDocumentDelegate != null)
-                                        && ((tmpSinkHelper.m_BeforePrintDocumentDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_BeforePrintDocumentDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -362,7 +358,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -393,10 +389,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_BeforePreviewActionDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -422,8 +418,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_BeforePreviewActionDelegate != null)
-                                        && ((tmpSinkHelper.m_BeforePreviewActionDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_BeforePreviewActionDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -431,7 +426,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -461,10 +456,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_AfterOpenDocumentDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -491,8 +486,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_AfterOpenDocumentDelegate != null)
-                                        && ((tmpSinkHelper.m_AfterOpenDocumentDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_AfterOpenDocumentDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -500,7 +494,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -531,10 +525,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_BeforeConvertDocumentDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -560,8 +554,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_BeforeConvertDocumentDelegate != null)
-                                        && ((tmpSinkHelper.m_BeforeConvertDocumentDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_BeforeConvertDocumentDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -569,7 +562,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -599,10 +592,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_AfterConvertDocumentDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -628,8 +621,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_AfterConvertDocumentDelegate != null)
-                                        && ((tmpSinkHelper.m_AfterConvertDocumentDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_AfterConvertDocumentDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -637,7 +629,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -668,10 +660,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_AfterNewDocumentDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -698,8 +690,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_AfterNewDocumentDelegate != null)
-                                        && ((tmpSinkHelper.m_AfterNewDocumentDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_AfterNewDocumentDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -707,7 +698,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -737,10 +728,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_BeforeRenameDocumentDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -766,8 +757,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_BeforeRenameDocumentDelegate != null)
-                                        && ((tmpSinkHelper.m_BeforeRenameDocumentDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_BeforeRenameDocumentDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -775,7 +765,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -805,10 +795,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_AfterRenameDocumentDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -834,8 +824,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_AfterRenameDocumentDelegate != null)
-                                        && ((tmpSinkHelper.m_AfterRenameDocumentDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_AfterRenameDocumentDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -843,7 +832,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -873,10 +862,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_BeforeDeleteDocumentDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -902,8 +891,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_BeforeDeleteDocumentDelegate != null)
-                                        && ((tmpSinkHelper.m_BeforeDeleteDocumentDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_BeforeDeleteDocumentDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -911,7 +899,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -941,10 +929,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_AfterDeleteDocumentDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -970,8 +958,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_AfterDeleteDocumentDelegate != null)
-                                        && ((tmpSinkHelper.m_AfterDeleteDocumentDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_AfterDeleteDocumentDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -979,7 +966,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -1009,10 +996,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_AfterAppExitDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -1039,8 +1026,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_AfterAppExitDelegate != null)
-                                        && ((tmpSinkHelper.m_AfterAppExitDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_AfterAppExitDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -1048,7 +1034,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -1079,10 +1065,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_BeforeContactSelectionDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -1109,8 +1095,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_BeforeContactSelectionDelegate != null)
-                                        && ((tmpSinkHelper.m_BeforeContactSelectionDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_BeforeContactSelectionDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -1118,7 +1103,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -1148,10 +1133,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_AfterContactSelectionDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -1177,8 +1162,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_AfterContactSelectionDelegate != null)
-                                        && ((tmpSinkHelper.m_AfterContactSelectionDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_AfterContactSelectionDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -1186,7 +1170,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -1216,10 +1200,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_BeforeShippingSelectionDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -1245,8 +1229,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_BeforeShippingSelectionDelegate != null)
-                                        && ((tmpSinkHelper.m_BeforeShippingSelectionDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_BeforeShippingSelectionDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -1254,7 +1237,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -1284,10 +1267,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_AfterShippingSelectionDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -1313,8 +1296,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_AfterShippingSelectionDelegate != null)
-                                        && ((tmpSinkHelper.m_AfterShippingSelectionDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_AfterShippingSelectionDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -1322,7 +1304,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
@@ -1352,10 +1334,10 @@ namespace DorvoTec
                 }
                 __Application_SinkHelper tmpSinkHelper = new __Application_SinkHelper();
                 int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(tmpSinkHelper)), out tmpCookie);
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
                 tmpSinkHelper.m_dwCookie = tmpCookie;
                 tmpSinkHelper.m_BeforeEmailRecipientSelectionDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(tmpSinkHelper)));
+                this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             } finally
             {
                 System.Threading.Monitor.Exit(this);
@@ -1381,8 +1363,7 @@ namespace DorvoTec
                         {
                             __Application_SinkHelper tmpSinkHelper = ((__Application_SinkHelper)(this.m_aEventSinkHelpers[tmpIndex]));
                             if (((tmpSinkHelper.m_BeforeEmailRecipientSelectionDelegate != null)
-                                        && ((tmpSinkHelper.m_BeforeEmailRecipientSelectionDelegate.Equals(handler) == true)
-                                        && (0 == 0))))
+                                        && tmpSinkHelper.m_BeforeEmailRecipientSelectionDelegate.Equals(handler)))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(tmpIndex);
                                 this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -1390,7 +1371,7 @@ namespace DorvoTec
                                 {
                                     break;
                                 }
-                                System.Runtime.InteropServices.Marshal.ReleaseComObject(((object)(this.m_ConnectionPoint)));
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                                 break;
