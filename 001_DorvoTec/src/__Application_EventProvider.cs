@@ -38,11 +38,10 @@ namespace DorvoTec
         private void Init()
         {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint tmpConnectionPoint = null;
-            // The 16-byte array forms the IID of the outgoing event interface whose connection
-            // point is requested; Guid's byte-array constructor throws ArgumentException unless
-            // the array has exactly 16 elements. Advise later accepts a helper only if it
-            // implements the interface this IID names.
-            System.Guid tmpIID = new System.Guid(new byte[] { 0x1D, 0xFD, 0x87, 0x5F, 0x5B, 0x6A, 0x6E, 0x4D, 0xBF, 0xF3, 0xA8, 0xC5, 0xDD, 0x72, 0x69, 0xB });
+            // This is the IID of the outgoing event interface whose connection point is
+            // requested. Advise later accepts a helper only if it implements the interface this
+            // IID names.
+            System.Guid tmpIID = typeof(__Application).GUID;
             // This ComTypes method is not PreserveSig, so a failing HRESULT surfaces as an
             // exception. In that case m_ConnectionPoint stays null, the list is untouched, and the
             // add_ call that triggered Init fails without listing anything.
