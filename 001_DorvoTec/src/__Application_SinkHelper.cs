@@ -93,45 +93,45 @@ namespace DorvoTec {
         /// The ref flag goes back to the caller as the handler leaves it. With no handler set it
         /// comes back unchanged.
         /// </summary>
-        public void BeforeSaveDocument(short a, ref bool b) {
+        public void BeforeSaveDocument(short iSaveAction, ref bool bCancel) {
             // A null check guards each call because any delegate may be left unassigned, and the
             // event then returns without touching its arguments. The field is read twice, so a
             // delegate cleared on another thread between the check and the call would throw.
             if ((this.m_BeforeSaveDocumentDelegate != null)) {
-                this.m_BeforeSaveDocumentDelegate(a, ref b);
+                this.m_BeforeSaveDocumentDelegate(iSaveAction, ref bCancel);
             }
         }
         
-        public void AfterSaveDocument(short a) {
+        public void AfterSaveDocument(short iResult) {
             if ((this.m_AfterSaveDocumentDelegate != null)) {
-                this.m_AfterSaveDocumentDelegate(a);
+                this.m_AfterSaveDocumentDelegate(iResult);
             }
         }
         
         /// <summary>
         /// This is the only print event with just a flag and no other arguments.
         /// </summary>
-        public void BeforePrint(ref bool a) {
+        public void BeforePrint(ref bool bCancel) {
             if ((this.m_BeforePrintDelegate != null)) {
-                this.m_BeforePrintDelegate(ref a);
+                this.m_BeforePrintDelegate(ref bCancel);
             }
         }
         
         /// <summary>
         /// The string is passed to the handler as received, with no null or empty check.
         /// </summary>
-        public void BeforePrintDocument(short a, short b, string c, ref bool d) {
+        public void BeforePrintDocument(short iPrintMethod, short iLayoutType, string sLayoutFileName, ref bool bCancel) {
             if ((this.m_BeforePrintDocumentDelegate != null)) {
-                this.m_BeforePrintDocumentDelegate(a, b, c, ref d);
+                this.m_BeforePrintDocumentDelegate(iPrintMethod, iLayoutType, sLayoutFileName, ref bCancel);
             }
         }
         
         /// <summary>
         /// Six arguments are forwarded in order, and only the last flag is ref.
         /// </summary>
-        public void BeforePreviewAction(short a, string b, short c, short d, string e, ref bool f) {
+        public void BeforePreviewAction(short iAction, string sReference, short iSource, short iLayoutType, string sLayoutFileName, ref bool bCancel) {
             if ((this.m_BeforePreviewActionDelegate != null)) {
-                this.m_BeforePreviewActionDelegate(a, b, c, d, e, ref f);
+                this.m_BeforePreviewActionDelegate(iAction, sReference, iSource, iLayoutType, sLayoutFileName, ref bCancel);
             }
         }
         
@@ -148,9 +148,9 @@ namespace DorvoTec {
         /// Both arguments are ref, so the handler can change the short as well as the flag. The
         /// caller sees those values after the call.
         /// </summary>
-        public void BeforeConvertDocument(ref short a, ref bool b) {
+        public void BeforeConvertDocument(ref short iDestinationType, ref bool bCancel) {
             if ((this.m_BeforeConvertDocumentDelegate != null)) {
-                this.m_BeforeConvertDocumentDelegate(ref a, ref b);
+                this.m_BeforeConvertDocumentDelegate(ref iDestinationType, ref bCancel);
             }
         }
         
@@ -158,21 +158,21 @@ namespace DorvoTec {
         /// The short is ref here, unlike AfterSaveDocument and AfterNewDocument, so a handler can
         /// write it back.
         /// </summary>
-        public void AfterConvertDocument(ref short a) {
+        public void AfterConvertDocument(ref short iResult) {
             if ((this.m_AfterConvertDocumentDelegate != null)) {
-                this.m_AfterConvertDocumentDelegate(ref a);
+                this.m_AfterConvertDocumentDelegate(ref iResult);
             }
         }
         
-        public void AfterNewDocument(short a) {
+        public void AfterNewDocument(short iSource) {
             if ((this.m_AfterNewDocumentDelegate != null)) {
-                this.m_AfterNewDocumentDelegate(a);
+                this.m_AfterNewDocumentDelegate(iSource);
             }
         }
         
-        public void BeforeRenameDocument(string a, ref bool b) {
+        public void BeforeRenameDocument(string sNewDocName, ref bool bCancel) {
             if ((this.m_BeforeRenameDocumentDelegate != null)) {
-                this.m_BeforeRenameDocumentDelegate(a, ref b);
+                this.m_BeforeRenameDocumentDelegate(sNewDocName, ref bCancel);
             }
         }
         
@@ -180,9 +180,9 @@ namespace DorvoTec {
         /// As with AfterConvertDocument, the short is ref and any change the handler makes is
         /// returned to the caller.
         /// </summary>
-        public void AfterRenameDocument(ref short a) {
+        public void AfterRenameDocument(ref short iResult) {
             if ((this.m_AfterRenameDocumentDelegate != null)) {
-                this.m_AfterRenameDocumentDelegate(ref a);
+                this.m_AfterRenameDocumentDelegate(ref iResult);
             }
         }
         
@@ -190,9 +190,9 @@ namespace DorvoTec {
         /// The int and short are inputs only, and only the last flag is returned.
         /// AfterDeleteDocument takes the same two types in the opposite order, int before short.
         /// </summary>
-        public void BeforeDeleteDocument(short a, int b, ref bool c) {
+        public void BeforeDeleteDocument(short iSource, int lDocID, ref bool bCancel) {
             if ((this.m_BeforeDeleteDocumentDelegate != null)) {
-                this.m_BeforeDeleteDocumentDelegate(a, b, ref c);
+                this.m_BeforeDeleteDocumentDelegate(iSource, lDocID, ref bCancel);
             }
         }
         
@@ -200,9 +200,9 @@ namespace DorvoTec {
         /// Argument order is int then short, the reverse of BeforeDeleteDocument. Both go straight
         /// through to the delegate in the order received.
         /// </summary>
-        public void AfterDeleteDocument(int a, short b) {
+        public void AfterDeleteDocument(int lDocID, short iResult) {
             if ((this.m_AfterDeleteDocumentDelegate != null)) {
-                this.m_AfterDeleteDocumentDelegate(a, b);
+                this.m_AfterDeleteDocumentDelegate(lDocID, iResult);
             }
         }
         
@@ -219,30 +219,30 @@ namespace DorvoTec {
         /// The second short is ref, so the handler can hand a value back. The first is passed in
         /// only.
         /// </summary>
-        public void BeforeContactSelection(short a, ref short b) {
+        public void BeforeContactSelection(short iType, ref short iSource) {
             if ((this.m_BeforeContactSelectionDelegate != null)) {
-                this.m_BeforeContactSelectionDelegate(a, ref b);
+                this.m_BeforeContactSelectionDelegate(iType, ref iSource);
             }
         }
         
-        public void AfterContactSelection(short a) {
+        public void AfterContactSelection(short iType) {
             if ((this.m_AfterContactSelectionDelegate != null)) {
-                this.m_AfterContactSelectionDelegate(a);
+                this.m_AfterContactSelectionDelegate(iType);
             }
         }
         
         /// <summary>
         /// Only the flag is passed in, and it is returned as the handler leaves it.
         /// </summary>
-        public void BeforeShippingSelection(ref bool a) {
+        public void BeforeShippingSelection(ref bool bCancel) {
             if ((this.m_BeforeShippingSelectionDelegate != null)) {
-                this.m_BeforeShippingSelectionDelegate(ref a);
+                this.m_BeforeShippingSelectionDelegate(ref bCancel);
             }
         }
         
-        public void AfterShippingSelection(short a) {
+        public void AfterShippingSelection(short iResult) {
             if ((this.m_AfterShippingSelectionDelegate != null)) {
-                this.m_AfterShippingSelectionDelegate(a);
+                this.m_AfterShippingSelectionDelegate(iResult);
             }
         }
         
@@ -250,9 +250,9 @@ namespace DorvoTec {
         /// All five strings and the flag are ref parameters. Whatever the handler assigns to them
         /// is passed back to the caller, and with no handler they come back as they were received.
         /// </summary>
-        public void BeforeEmailRecipientSelection(short a, ref string b, ref string c, ref string d, ref string e, ref string f, ref bool g) {
+        public void BeforeEmailRecipientSelection(short iRecipientType, ref string sTOList, ref string sFrom, ref string sCCList, ref string sBCCList, ref string sSubject, ref bool bSuppressQWAction) {
             if ((this.m_BeforeEmailRecipientSelectionDelegate != null)) {
-                this.m_BeforeEmailRecipientSelectionDelegate(a, ref b, ref c, ref d, ref e, ref f, ref g);
+                this.m_BeforeEmailRecipientSelectionDelegate(iRecipientType, ref sTOList, ref sFrom, ref sCCList, ref sBCCList, ref sSubject, ref bSuppressQWAction);
             }
         }
         
