@@ -11,7 +11,7 @@ namespace DorvoTec
     /// </summary>
     [sys.Runtime.InteropServices.ComImportAttribute()]
     [sys.Runtime.InteropServices.GuidAttribute("BF3F4613-AFF4-446A-AC43-C3662696FF48")]
-    [sys.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
+    [sys.Runtime.InteropServices.TypeLibTypeAttribute(sys.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public interface Application___v1
     {
         
@@ -151,7 +151,7 @@ namespace DorvoTec
     /// </summary>
     [sys.Runtime.InteropServices.ComImportAttribute()]
     [sys.Runtime.InteropServices.GuidAttribute("B81E7828-561F-4A33-93F6-6B0E1B97459A")]
-    [sys.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
+    [sys.Runtime.InteropServices.TypeLibTypeAttribute(sys.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public interface Application___v2
     {
         
@@ -276,7 +276,7 @@ namespace DorvoTec
     /// </summary>
     [sys.Runtime.InteropServices.ComImportAttribute()]
     [sys.Runtime.InteropServices.GuidAttribute("275257B6-7C43-11D9-862D-0002B387F5BC")]
-    [sys.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
+    [sys.Runtime.InteropServices.TypeLibTypeAttribute(sys.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public interface Application___v0
     {
         
