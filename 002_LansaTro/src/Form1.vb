@@ -177,8 +177,8 @@ Public Class Form1
         Try
             Statuses = LoadStatusEntity(returnXMLData)
             cboStatus.Items.Clear()
-            For Each ocontact In Statuses
-                cboStatus.Items.Add(ocontact.friendlyname)
+            For Each ostatus In Statuses
+                cboStatus.Items.Add(ostatus.friendlyname)
             Next
             ' The last active status is preselected; an empty list gives -1.
             cboStatus.SelectedIndex = cboStatus.Items.Count - 1
@@ -385,9 +385,9 @@ Public Class Form1
         ReturnOpportunity = Nothing
         If OppID <> "" Then
 
-            For Each ocontact In Opportunities
-                If ocontact.id = OppID Then
-                    Return ocontact
+            For Each oopportunity In Opportunities
+                If oopportunity.id = OppID Then
+                    Return oopportunity
                 End If
             Next
         End If
@@ -965,9 +965,9 @@ Public Class Form1
         ReturnCreatedOppID = ""
         If sName <> "" Then
 
-            For Each ocontact In Opportunities
-                If ocontact.title = sName Then
-                    Return ocontact.id
+            For Each oopportunity In Opportunities
+                If oopportunity.title = sName Then
+                    Return oopportunity.id
                 End If
             Next
         End If

@@ -14,13 +14,13 @@ Public Class Security
     End Function
     Public Function PHPMD5Encrypt(ByVal pass As String)
         Try
-            Dim md5M5Machine As System.Security.Cryptography.MD5 = System.Security.Cryptography.MD5.Create()
-            Dim hach() As Byte = md5M5Machine.ComputeHash(System.Text.Encoding.Default.GetBytes(pass))
+            Dim md5Machine As System.Security.Cryptography.MD5 = System.Security.Cryptography.MD5.Create()
+            Dim hash() As Byte = md5Machine.ComputeHash(System.Text.Encoding.Default.GetBytes(pass))
             Dim sb As New System.Text.StringBuilder()
             Dim i As Integer
 
-            For i = 0 To hach.Length - 1 Step 1
-                sb.AppendFormat("{0:x2}", hach(i))
+            For i = 0 To hash.Length - 1 Step 1
+                sb.AppendFormat("{0:x2}", hash(i))
             Next
             Return sb.ToString()
         Catch
