@@ -1,6 +1,6 @@
 Imports DorvoTecStandIn
 
-''' <summary>The jobs that talk to LansaTro, against the stand-in server and its data.json.</summary>
+''' <summary>What talks to LansaTro, tested against the stand-in server and its data.json.</summary>
 Public Class LansaTroTests
 
     Private Shared Function GridNames(ByVal form As Form1) As String()

@@ -1,6 +1,6 @@
 Imports System.Xml
 
-''' <summary>The rules that the LansaTro jobs rest on.</summary>
+''' <summary>The rules that LansaTro rests on.</summary>
 Public Class RulesTests
 
     Private Const StatusRow As String = "<row><pkey>{0}</pkey><active>{1}</active><friendlyname>{2}</friendlyname><fieldname>status</fieldname><item>{3}</item><itemtype>opportunity</itemtype></row>"
