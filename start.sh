@@ -3,8 +3,8 @@
 # the display in $DISPLAY.
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build 002_LansaTro/src -v q -nologo
+dotnet build LansaTro/src -v q -nologo
 python3 stubs/lansatro/server.py "${LANSATRO_PORT:-8080}" &
 trap 'kill $! 2>/dev/null' EXIT
 export MONO_IOMAP=all FONTCONFIG_FILE="$PWD/fonts.conf"
-mono 002_LansaTro/src/bin/Debug/net48/LansaTro.exe
+mono LansaTro/src/bin/Debug/net48/LansaTro.exe

@@ -14,5 +14,5 @@ server=$!
 trap 'kill $server 2>/dev/null' EXIT
 read -r LANSATRO_URL <&3
 export LANSATRO_URL
-dotnet test 001_DorvoTec/tests
-dotnet test 002_LansaTro/tests --blame-hang-timeout 5m
+dotnet test DorvoTec/tests
+dotnet test LansaTro/tests --blame-hang-timeout 5m
